@@ -1,0 +1,148 @@
+Imports MySql.Data.MySqlClient
+Imports CrystalDecisions
+Imports CrystalDecisions.Windows
+Imports CrystalDecisions.CrystalReports.Engine
+Imports CrystalDecisions.ReportSource
+Imports System.Data
+Imports System.Data.Odbc
+
+Module MainModule
+
+
+    Public MyConString As String ' holds the Connection String
+    Public IsConnected As Boolean
+
+    Public myReport As New ReportDocument
+    Public RData As New DataSet
+    Public KAdapter As New OdbcDataAdapter
+    Public XYcommand As New OdbcCommand
+    Public cmd As New MySqlCommand
+    Public Gflag As Boolean
+    Public BconnectObj As New MySqlConnection
+    Public Conn As New Odbc.OdbcConnection
+    Public toggleForm As Integer = 0
+    Public FormMain As New Form
+
+
+    ''' <summary>
+    ''' Swaps in a new unopened Conn and a parameterless XYcommand, so no earlier query's parameters
+    ''' carry over. Always returns 0.
+    ''' </summary>
+    Function ResetMycmd() As Integer
+        XYcommand.Dispose()
+        XYcommand = Nothing
+        Conn.Dispose()
+
+        MyConString = "DRIVER={MySQL ODBC 3.51 Driver};SERVER=" & "localhost" & ";" & _
+                      "DATABASE=" & "bincard" & "; UID=" & "root" & _
+                      "; PASSWORD=" & "" & ";"
+        Conn = New Odbc.OdbcConnection
+        Conn.ConnectionString = MyConString
+        XYcommand = New OdbcCommand
+
+    End Function
+
+
+    ''' <summary>
+    ''' Returns 1 if the MySQL connection opened, 0 otherwise; it is closed again in both cases.
+    ''' </summary>
+    Public Function Startup() As Integer
+
+
+        Dim connectionSuccess As Boolean = False
+
+        DatabaseConnection()
+
+        Try
+
+            BconnectObj.Open()
+
+            connectionSuccess = True
+
+        Catch c As MySqlException
+
+            MessageBox.Show("Error Connecting to Database: " & c.Message)
+            connectionSuccess = False
+
+        Finally
+        End Try
+
+        If connectionSuccess = True Then
+
+            MsgBox("Connection  to the Server Succeeded")
+
+            BconnectObj.Close()
+
+            Return (1)
+        Else
+            BconnectObj.Close()
+            Return (0)
+        End If
+
+    End Function
+
+    Public Sub DatabaseConnection()
+
+        BconnectObj = New MySqlConnection("Host=Localhost; Database=bincard; UserId=root; Password=")
+        BconnectObj.Close()
+
+    End Sub
+
+    Public Function PrintBinCard(ByVal idtx As String) As Integer
+
+        Dim IsSQLDataAdapterError As Boolean
+
+        Dim MSql As String
+        Dim SqlCount As String
+
+        ' The ? is a positional ODBC placeholder, so parameters bind by order, not by name.
+        SqlCount = "Select StockCode,StockDescr,DateMvt,qtyRec, qtyDispa,Comments, Flag From stockbincard  Where StockCode = ? "
+
+        IsSQLDataAdapterError = False
+        Try
+
+            Call ResetMycmd()
+            If Conn.State = ConnectionState.Closed Then
+                Conn.Open()
+            End If
+            Try
+                XYcommand.Connection = Conn
+                XYcommand.CommandText = SqlCount
+                ' A Nothing idtx is sent as an empty string, not a null.
+                XYcommand.Parameters.AddWithValue("@StockCode", If(idtx, String.Empty))
+                KAdapter.SelectCommand = XYcommand
+                ' Fill appends rows, which is why RData is cleared after the viewer closes.
+                KAdapter.Fill(RData)
+
+                ' This path resolves against the current working directory, not the executable's
+                ' folder.
+                myReport.Load(".\ReportBinCard.rpt")
+                myReport.SetDataSource(RData)
+
+
+                FormMain = New ReportBinCardView
+                FormMain.Text = FormMain.Text
+                ' ShowDialog blocks until the viewer closes.
+                FormMain.ShowDialog()
+
+            Catch myerror As MySqlException
+
+                MsgBox("Error reading from the ExamProcess Database :" & myerror.Message)
+                IsSQLDataAdapterError = True
+            End Try
+
+        Catch myerror As MySqlException
+
+            IsSQLDataAdapterError = True
+            MsgBox("Error Connecting to the ExamProcess Database :" & myerror.Message)
+
+        End Try
+
+        Conn.Close()
+
+        RData.Clear()
+        RData.Dispose()
+
+
+    End Function
+End Module
