@@ -33,9 +33,7 @@ Module MainModule
         XYcommand = Nothing
         Conn.Dispose()
 
-        MyConString = "DRIVER={MySQL ODBC 3.51 Driver};SERVER=" & "localhost" & ";" & _
-                      "DATABASE=" & "bincard" & "; UID=" & "root" & _
-                      "; PASSWORD=" & "" & ";"
+        MyConString = ConfigurationManager.ConnectionStrings("BinCardOdbc").ConnectionString
         Conn = New Odbc.OdbcConnection
         Conn.ConnectionString = MyConString
         XYcommand = New OdbcCommand
@@ -83,7 +81,7 @@ Module MainModule
 
     Public Sub DatabaseConnection()
 
-        BconnectObj = New MySqlConnection("Host=Localhost; Database=bincard; UserId=root; Password=")
+        BconnectObj = New MySqlConnection(ConfigurationManager.ConnectionStrings("BinCard").ConnectionString)
         BconnectObj.Close()
 
     End Sub
@@ -124,14 +122,15 @@ Module MainModule
                 FormMain.Text = FormMain.Text
                 ' ShowDialog blocks until the viewer closes.
                 FormMain.ShowDialog()
+                FormMain.Dispose()
 
-            Catch myerror As MySqlException
+            Catch myerror As OdbcException
 
                 MsgBox("Error reading from the ExamProcess Database :" & myerror.Message)
                 IsSQLDataAdapterError = True
             End Try
 
-        Catch myerror As MySqlException
+        Catch myerror As OdbcException
 
             IsSQLDataAdapterError = True
             MsgBox("Error Connecting to the ExamProcess Database :" & myerror.Message)

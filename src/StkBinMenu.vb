@@ -13,6 +13,7 @@ Public Class StkBinMenu
         MainModule.toggleForm = 1
         MainModule.FormMain = New dataentry
         MainModule.FormMain.ShowDialog()
+        MainModule.FormMain.Dispose()
     End Sub
 
     Private Sub StkBinMenu_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -24,11 +25,13 @@ Public Class StkBinMenu
         MainModule.toggleForm = 2
         MainModule.FormMain = New dataentry
         MainModule.FormMain.ShowDialog()
+        MainModule.FormMain.Dispose()
     End Sub
 
     Private Sub PrintBinCardToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintBinCardToolStripMenuItem.Click
         MainModule.toggleForm = 3
         MainModule.FormMain = New dataentry
         MainModule.FormMain.ShowDialog()
+        MainModule.FormMain.Dispose()
     End Sub
 End Class

@@ -21,9 +21,11 @@ Public Class StockBinCardTests
         Return CStr(box.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box))
     End Function
 
+    Private Const BinCardConnection As String = "Host=Localhost; Database=bincard; UserId=root; Password="
+
     Private Shared Function Rows(ByVal stockCode As String, Optional ByVal deleteFirst As Boolean = False) As DataTable
         Dim table As New DataTable
-        Using connection As New MySqlConnection("Host=Localhost; Database=bincard; UserId=root; Password=")
+        Using connection As New MySqlConnection(BinCardConnection)
             connection.Open()
             If deleteFirst Then
                 Dim delete As New MySqlCommand("Delete From stockbincard Where StockCode = @StockCode", connection)
@@ -126,6 +128,19 @@ Public Class StockBinCardTests
 
         Assert.Equal({"TEST-P1 10 0", "TEST-P1 0 4"}, print("TEST-P1"))
         Assert.Equal({"TEST-P2 7 0"}, print("TEST-P2"))
+
+        ' A query that fails on the server shows why and leaves the ODBC connection closed.
+        Dim message As String = Nothing
+        MySqlHelper.ExecuteNonQuery(BinCardConnection, "Rename Table stockbincard To stockbincard_off")
+        Try
+            Using CloseNextDialog(Sub(box) message = MessageText(box))
+                entry.btnSave.PerformClick()
+            End Using
+        Finally
+            MySqlHelper.ExecuteNonQuery(BinCardConnection, "Rename Table stockbincard_off To stockbincard")
+        End Try
+        Assert.StartsWith("Error reading from the ExamProcess Database :", message)
+        Assert.Equal(ConnectionState.Closed, MainModule.Conn.State)
         entry.Close()
     End Sub
 End Class
