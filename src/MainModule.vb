@@ -13,9 +13,9 @@ Module MainModule
     Public IsConnected As Boolean
 
     Public myReport As New ReportDocument
-    Public RData As New DataSet
-    Public KAdapter As New OdbcDataAdapter
-    Public XYcommand As New OdbcCommand
+    Public ReportData As New DataSet
+    Public ReportAdapter As New OdbcDataAdapter
+    Public ReportCommand As New OdbcCommand
     Public cmd As New MySqlCommand
     Public Gflag As Boolean
     Public BconnectObj As New MySqlConnection
@@ -25,18 +25,18 @@ Module MainModule
 
 
     ''' <summary>
-    ''' Swaps in a new unopened Conn and a parameterless XYcommand, so no earlier query's parameters
+    ''' Swaps in a new unopened Conn and a parameterless ReportCommand, so no earlier query's parameters
     ''' carry over. Always returns 0.
     ''' </summary>
     Function ResetMycmd() As Integer
-        XYcommand.Dispose()
-        XYcommand = Nothing
+        ReportCommand.Dispose()
+        ReportCommand = Nothing
         Conn.Dispose()
 
         MyConString = ConfigurationManager.ConnectionStrings("BinCardOdbc").ConnectionString
         Conn = New Odbc.OdbcConnection
         Conn.ConnectionString = MyConString
-        XYcommand = New OdbcCommand
+        ReportCommand = New OdbcCommand
 
     End Function
 
@@ -104,18 +104,18 @@ Module MainModule
                 Conn.Open()
             End If
             Try
-                XYcommand.Connection = Conn
-                XYcommand.CommandText = SqlCount
+                ReportCommand.Connection = Conn
+                ReportCommand.CommandText = SqlCount
                 ' A Nothing idtx is sent as an empty string, not a null.
-                XYcommand.Parameters.AddWithValue("@StockCode", If(idtx, String.Empty))
-                KAdapter.SelectCommand = XYcommand
-                ' Fill appends rows, which is why RData is cleared after the viewer closes.
-                KAdapter.Fill(RData)
+                ReportCommand.Parameters.AddWithValue("@StockCode", If(idtx, String.Empty))
+                ReportAdapter.SelectCommand = ReportCommand
+                ' Fill appends rows, which is why ReportData is cleared after the viewer closes.
+                ReportAdapter.Fill(ReportData)
 
                 ' This path resolves against the current working directory, not the executable's
                 ' folder.
                 myReport.Load(".\ReportBinCard.rpt")
-                myReport.SetDataSource(RData)
+                myReport.SetDataSource(ReportData)
 
 
                 FormMain = New ReportBinCardView
@@ -139,8 +139,8 @@ Module MainModule
 
         Conn.Close()
 
-        RData.Clear()
-        RData.Dispose()
+        ReportData.Clear()
+        ReportData.Dispose()
 
 
     End Function
