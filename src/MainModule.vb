@@ -18,7 +18,7 @@ Module MainModule
     Public ReportCommand As New OdbcCommand
     Public cmd As New MySqlCommand
     Public Gflag As Boolean
-    Public BconnectObj As New MySqlConnection
+    Public MySqlConn As New MySqlConnection
     Public Conn As New Odbc.OdbcConnection
     Public toggleForm As Integer = 0
     Public FormMain As New Form
@@ -53,7 +53,7 @@ Module MainModule
 
         Try
 
-            BconnectObj.Open()
+            MySqlConn.Open()
 
             connectionSuccess = True
 
@@ -69,11 +69,11 @@ Module MainModule
 
             MsgBox("Connection  to the Server Succeeded")
 
-            BconnectObj.Close()
+            MySqlConn.Close()
 
             Return (1)
         Else
-            BconnectObj.Close()
+            MySqlConn.Close()
             Return (0)
         End If
 
@@ -81,8 +81,8 @@ Module MainModule
 
     Public Sub DatabaseConnection()
 
-        BconnectObj = New MySqlConnection(ConfigurationManager.ConnectionStrings("BinCard").ConnectionString)
-        BconnectObj.Close()
+        MySqlConn = New MySqlConnection(ConfigurationManager.ConnectionStrings("BinCard").ConnectionString)
+        MySqlConn.Close()
 
     End Sub
 

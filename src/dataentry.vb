@@ -39,7 +39,7 @@ Public Class dataentry
 
         DatabaseConnection()
         cmd = New MySqlCommand("Insert Into stockbincard (StockCode,StockDescr,DateMvt,qtyRec,qtyDispa,Comments,Flag) " & _
-                               "Values (@StockCode,@StockDescr,@DateMvt,@qtyRec,@qtyDispa,@Comments,@Flag)", BconnectObj)
+                               "Values (@StockCode,@StockDescr,@DateMvt,@qtyRec,@qtyDispa,@Comments,@Flag)", MySqlConn)
         cmd.Parameters.AddWithValue("@StockCode", txtStockCode.Text.Trim)
         cmd.Parameters.AddWithValue("@StockDescr", txtStockDescr.Text)
         cmd.Parameters.AddWithValue("@DateMvt", dtpDateMvt.Value.Date)
@@ -49,12 +49,12 @@ Public Class dataentry
         cmd.Parameters.AddWithValue("@Flag", If(MainModule.toggleForm = 1, "R", "D"))
 
         Try
-            BconnectObj.Open()
+            MySqlConn.Open()
             cmd.ExecuteNonQuery()
-            BconnectObj.Close()
+            MySqlConn.Close()
             Me.Close()
         Catch myerror As MySqlException
-            BconnectObj.Close()
+            MySqlConn.Close()
             MsgBox("Error saving to the Database :" & myerror.Message)
         End Try
     End Sub
