@@ -86,15 +86,15 @@ Module MainModule
 
     End Sub
 
-    Public Function PrintBinCard(ByVal idtx As String) As Integer
+    Public Function PrintBinCard(ByVal stockCode As String) As Integer
 
         Dim IsSQLDataAdapterError As Boolean
 
         Dim MSql As String
-        Dim SqlCount As String
+        Dim SqlSelect As String
 
         ' The ? is a positional ODBC placeholder, so parameters bind by order, not by name.
-        SqlCount = "Select StockCode,StockDescr,DateMvt,qtyRec, qtyDispa,Comments, Flag From stockbincard  Where StockCode = ? "
+        SqlSelect = "Select StockCode,StockDescr,DateMvt,qtyRec, qtyDispa,Comments, Flag From stockbincard  Where StockCode = ? "
 
         IsSQLDataAdapterError = False
         Try
@@ -105,9 +105,9 @@ Module MainModule
             End If
             Try
                 ReportCommand.Connection = Conn
-                ReportCommand.CommandText = SqlCount
-                ' A Nothing idtx is sent as an empty string, not a null.
-                ReportCommand.Parameters.AddWithValue("@StockCode", If(idtx, String.Empty))
+                ReportCommand.CommandText = SqlSelect
+                ' A Nothing stockCode is sent as an empty string, not a null.
+                ReportCommand.Parameters.AddWithValue("@StockCode", If(stockCode, String.Empty))
                 ReportAdapter.SelectCommand = ReportCommand
                 ' Fill appends rows, which is why ReportData is cleared after the viewer closes.
                 ReportAdapter.Fill(ReportData)
