@@ -90,7 +90,6 @@ Module MainModule
 
         Dim IsSQLDataAdapterError As Boolean
 
-        Dim MSql As String
         Dim SqlSelect As String
 
         ' The ? is a positional ODBC placeholder, so parameters bind by order, not by name.
@@ -119,7 +118,6 @@ Module MainModule
 
 
                 FormMain = New ReportBinCardView
-                FormMain.Text = FormMain.Text
                 ' ShowDialog blocks until the viewer closes.
                 FormMain.ShowDialog()
                 FormMain.Dispose()
